@@ -34,7 +34,7 @@ Public Class testDataSetTests
     End Sub
 
     <Fact>
-    Public Sub RefusesDuplicateMissingAndTooLongNames()
+    Public Sub RefusesDuplicateOrMissingNamesAndTooLongText()
         Dim data As testDataSet = Filled()
         Assert.Throws(Of ConstraintException)(Sub() data.People.AddPeopleRow("Ann", "", "", 1, "", 1))
         Assert.Throws(Of NoNullAllowedException)(Sub() data.People.AddPeopleRow(data.People.NewPeopleRow()))
